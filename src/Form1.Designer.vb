@@ -189,7 +189,7 @@ Partial Class Form1
         Me.lblSavingsDebtReduction2.Font = New System.Drawing.Font("Arial", 11.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.lblSavingsDebtReduction2.Location = New System.Drawing.Point(260, 97)
         Me.lblSavingsDebtReduction2.Name = "lblSavingsDebtReduction2"
-        Me.lblSavingsDebtReduction2.Size = New System.Drawing.Size(119, 17)
+        Me.lblSavingsDebtReduction2.Size = New System.Drawing.Size(119, 19)
         Me.lblSavingsDebtReduction2.TabIndex = 37
         Me.lblSavingsDebtReduction2.Text = "$0"
         Me.lblSavingsDebtReduction2.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -217,7 +217,7 @@ Partial Class Form1
         Me.lblDiscretionarySpending2.Font = New System.Drawing.Font("Arial", 11.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.lblDiscretionarySpending2.Location = New System.Drawing.Point(260, 64)
         Me.lblDiscretionarySpending2.Name = "lblDiscretionarySpending2"
-        Me.lblDiscretionarySpending2.Size = New System.Drawing.Size(119, 17)
+        Me.lblDiscretionarySpending2.Size = New System.Drawing.Size(119, 19)
         Me.lblDiscretionarySpending2.TabIndex = 35
         Me.lblDiscretionarySpending2.Text = "$0"
         Me.lblDiscretionarySpending2.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -227,7 +227,7 @@ Partial Class Form1
         Me.lblLivingExpenses2.Font = New System.Drawing.Font("Arial", 11.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.lblLivingExpenses2.Location = New System.Drawing.Point(260, 31)
         Me.lblLivingExpenses2.Name = "lblLivingExpenses2"
-        Me.lblLivingExpenses2.Size = New System.Drawing.Size(119, 17)
+        Me.lblLivingExpenses2.Size = New System.Drawing.Size(119, 19)
         Me.lblLivingExpenses2.TabIndex = 33
         Me.lblLivingExpenses2.Text = "$0"
         Me.lblLivingExpenses2.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -280,7 +280,7 @@ Partial Class Form1
         Me.lblSavingsDebtReduction1.Font = New System.Drawing.Font("Arial", 11.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.lblSavingsDebtReduction1.Location = New System.Drawing.Point(260, 97)
         Me.lblSavingsDebtReduction1.Name = "lblSavingsDebtReduction1"
-        Me.lblSavingsDebtReduction1.Size = New System.Drawing.Size(119, 17)
+        Me.lblSavingsDebtReduction1.Size = New System.Drawing.Size(119, 19)
         Me.lblSavingsDebtReduction1.TabIndex = 37
         Me.lblSavingsDebtReduction1.Text = "$0"
         Me.lblSavingsDebtReduction1.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -308,7 +308,7 @@ Partial Class Form1
         Me.lblDiscretionarySpending1.Font = New System.Drawing.Font("Arial", 11.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.lblDiscretionarySpending1.Location = New System.Drawing.Point(260, 64)
         Me.lblDiscretionarySpending1.Name = "lblDiscretionarySpending1"
-        Me.lblDiscretionarySpending1.Size = New System.Drawing.Size(119, 17)
+        Me.lblDiscretionarySpending1.Size = New System.Drawing.Size(119, 19)
         Me.lblDiscretionarySpending1.TabIndex = 35
         Me.lblDiscretionarySpending1.Text = "$0"
         Me.lblDiscretionarySpending1.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -318,7 +318,7 @@ Partial Class Form1
         Me.lblLivingExpenses1.Font = New System.Drawing.Font("Arial", 11.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.lblLivingExpenses1.Location = New System.Drawing.Point(260, 31)
         Me.lblLivingExpenses1.Name = "lblLivingExpenses1"
-        Me.lblLivingExpenses1.Size = New System.Drawing.Size(119, 17)
+        Me.lblLivingExpenses1.Size = New System.Drawing.Size(119, 19)
         Me.lblLivingExpenses1.TabIndex = 33
         Me.lblLivingExpenses1.Text = "$0"
         Me.lblLivingExpenses1.TextAlign = System.Drawing.ContentAlignment.MiddleRight

@@ -57,7 +57,7 @@ Public Class Form1
         Dim rsResx As Resources.ResXResourceSet
 
         ' Does the required RESX file exist?
-        If File.Exists("resources.resx") Then
+        If File.Exists("Resources.resx") Then
 
             ' Load the resources into memory
             rsResx = New Resources.ResXResourceSet("Resources.resx")
