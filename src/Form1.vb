@@ -215,10 +215,21 @@ Public Class Form1
     ' Save user settings
     Private Sub SaveSettings()
 
+        ' Keep the monthly income in the ProgramData folder
+        File.WriteAllText(strProgramDataFolder & "\Settings.txt", txtMonthlyIncome.Text)
+
     End Sub
 
     ' To restore saved settings... IF we need them
     Private Sub RestoreSettings()
+
+        ' Nothing saved yet on the first start
+        If File.Exists(strProgramDataFolder & "\Settings.txt") Then
+
+            ' Put the saved monthly income back
+            txtMonthlyIncome.Text = File.ReadAllText(strProgramDataFolder & "\Settings.txt")
+
+        End If
 
     End Sub
 
