@@ -137,8 +137,8 @@ Public Class Form1
             ' No side ads, set size for no ads
             pnlMain.Top = 30
             pnlMain.Left = 0
-            ' 728, the panel width, since the panel now sits at the left edge.
-            Width = pnlMain.Width
+            ' The panel width plus the border, since the panel now sits at the left edge.
+            Width = pnlMain.Width + Width - ClientSize.Width
             ' 510 + 75 = 585.
             Height = pnlMain.Height + 75
 

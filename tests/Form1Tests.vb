@@ -111,7 +111,7 @@ Public Class Form1Tests
     End Sub
 
     <Theory>
-    <InlineData(False, False, False, 0, 30, 728, 551)>
+    <InlineData(False, False, False, 0, 30, 734, 551)>
     <InlineData(True, False, False, 0, 32, 763, 627)>
     <InlineData(False, False, True, 0, 50, 928, 643)>
     <InlineData(True, True, True, 181, 32, 1095, 627)>
