@@ -53,7 +53,7 @@ Partial Class Form1
         Me.Label1 = New System.Windows.Forms.Label()
         Me.lblDiscretionarySpending1 = New System.Windows.Forms.Label()
         Me.lblLivingExpenses1 = New System.Windows.Forms.Label()
-        Me.lblMainFolder = New System.Windows.Forms.Label()
+        Me.lblMonthlyIncome = New System.Windows.Forms.Label()
         Me.MenuStrip1.SuspendLayout()
         CType(Me.picBottomAd, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.picRightAd, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -154,7 +154,7 @@ Partial Class Form1
         Me.pnlMain.Controls.Add(Me.GroupBox1)
         Me.pnlMain.Controls.Add(Me.btnCalculate)
         Me.pnlMain.Controls.Add(Me.txtMonthlyIncome)
-        Me.pnlMain.Controls.Add(Me.lblMainFolder)
+        Me.pnlMain.Controls.Add(Me.lblMonthlyIncome)
         Me.pnlMain.Font = New System.Drawing.Font("Arial", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.pnlMain.Location = New System.Drawing.Point(181, 34)
         Me.pnlMain.Name = "pnlMain"
@@ -323,14 +323,14 @@ Partial Class Form1
         Me.lblLivingExpenses1.Text = "$0"
         Me.lblLivingExpenses1.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
-        'lblMainFolder
+        'lblMonthlyIncome
         '
-        Me.lblMainFolder.AutoSize = True
-        Me.lblMainFolder.Location = New System.Drawing.Point(221, 33)
-        Me.lblMainFolder.Name = "lblMainFolder"
-        Me.lblMainFolder.Size = New System.Drawing.Size(172, 17)
-        Me.lblMainFolder.TabIndex = 11
-        Me.lblMainFolder.Text = "Monthly After Tax Income:"
+        Me.lblMonthlyIncome.AutoSize = True
+        Me.lblMonthlyIncome.Location = New System.Drawing.Point(221, 33)
+        Me.lblMonthlyIncome.Name = "lblMonthlyIncome"
+        Me.lblMonthlyIncome.Size = New System.Drawing.Size(172, 17)
+        Me.lblMonthlyIncome.TabIndex = 11
+        Me.lblMonthlyIncome.Text = "Monthly After Tax Income:"
         '
         'Form1
         '
@@ -381,7 +381,7 @@ Partial Class Form1
     Friend WithEvents HelpToolStripMenuItem As ToolStripMenuItem
     Friend WithEvents AboutToolStripMenuItem As ToolStripMenuItem
     Friend WithEvents GroupBox1 As GroupBox
-    Friend WithEvents lblMainFolder As Label
+    Friend WithEvents lblMonthlyIncome As Label
     Friend WithEvents Label11 As Label
     Friend WithEvents Label1 As Label
     Friend WithEvents lblDiscretionarySpending1 As Label
